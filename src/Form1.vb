@@ -21,7 +21,7 @@ Public Class Form1
         ' db.txt is read from the working directory. If it is missing, errors are skipped and p
         ' stays 0, so every list shows empty.
         reader = System.IO.File.OpenText("db.txt")
-        While reader.Peek <> -1
+        While reader IsNot Nothing AndAlso reader.Peek <> -1
             ' Lines alternate: a Mizo line, then its English line.
             mizotawng.Add(reader.ReadLine)
             saptawng.Add(reader.ReadLine)
