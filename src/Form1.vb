@@ -25,10 +25,9 @@ Public Class Form1
             ' Lines alternate: a Mizo line, then its English line.
             mizotawng.Add(reader.ReadLine)
             saptawng.Add(reader.ReadLine)
-            p += +1
+            p += 1
         End While
         reader.Close()
-        Dim i As Integer = 0
         ' Checking the radio button fires RadioButton1_CheckedChanged, which fills ListBox1. This
         ' must come after loading.
         RadioButton1.Checked = True
@@ -100,7 +99,7 @@ Public Class Form1
 
             For i As Integer = 0 To p - 1
                 ' Matches anywhere in the line, description included, ignoring case.
-                If mizotawng(i).ToString.ToLower.Contains(TextBox1.Text.ToLower) Then
+                If mizotawng(i).ToLower.Contains(TextBox1.Text.ToLower) Then
                     ListBox1.Items.Add(mizotawng(i).Split(","c)(0))
                 End If
             Next
@@ -109,7 +108,7 @@ Public Class Form1
             ListBox1.SelectedIndex = 0
         Else
             For i As Integer = 0 To p - 1
-                If saptawng(i).ToString.ToLower.Contains(TextBox1.Text.ToLower) Then
+                If saptawng(i).ToLower.Contains(TextBox1.Text.ToLower) Then
                     ListBox1.Items.Add(saptawng(i).Split(","c)(0))
                 End If
             Next
