@@ -9,23 +9,23 @@ Public Class Form1
     Dim mizotawng As New List(Of String)
     Dim saptawng As New List(Of String)
     ''' <summary>
-    ''' Count of loaded entries. The loops below bound on p, not on the list counts.
+    ''' Number of loaded entries. The loops below bound on it, not on the list counts.
     ''' </summary>
-    Dim p As Integer = 0
+    Dim count As Integer = 0
     Dim indx As Integer = 0
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
-        p = 0
+        count = 0
         saptawng.Clear()
         mizotawng.Clear()
-        ' db.txt is read from the working directory. If it is missing, errors are skipped and p
-        ' stays 0, so every list shows empty.
+        ' db.txt is read from the working directory. If it is missing, errors are skipped and
+        ' count stays 0, so every list shows empty.
         reader = System.IO.File.OpenText("db.txt")
         While reader IsNot Nothing AndAlso reader.Peek <> -1
             ' Lines alternate: a Mizo line, then its English line.
             mizotawng.Add(reader.ReadLine)
             saptawng.Add(reader.ReadLine)
-            p += 1
+            count += 1
         End While
         reader.Close()
         ' Checking the radio button fires RadioButton1_CheckedChanged, which fills ListBox1. This
@@ -68,7 +68,7 @@ Public Class Form1
         RichTextBox2.Text = ""
         read = ListBox1.SelectedItem
         If RadioButton1.Checked = True Then
-            For r As Integer = 0 To p - 1
+            For r As Integer = 0 To count - 1
                 If read = mizotawng(r).Split(","c)(0) Then
                     ' Putting the word and its description on separate lines.
                     RichTextBox1.Text = saptawng(r).Replace(", ", vbCrLf)
@@ -79,7 +79,7 @@ Public Class Form1
 
             Next
         Else
-            For r As Integer = 0 To p - 1
+            For r As Integer = 0 To count - 1
                 If read = saptawng(r).Split(","c)(0) Then
                     RichTextBox1.Text = mizotawng(r).Replace(", ", vbCrLf)
                     RichTextBox2.Text = saptawng(r).Split(","c)(1)
@@ -97,7 +97,7 @@ Public Class Form1
         ListBox1.Items.Clear()
         If RadioButton1.Checked Then
 
-            For i As Integer = 0 To p - 1
+            For i As Integer = 0 To count - 1
                 ' Matches anywhere in the line, description included, ignoring case.
                 If mizotawng(i).ToLower.Contains(TextBox1.Text.ToLower) Then
                     ListBox1.Items.Add(mizotawng(i).Split(","c)(0))
@@ -107,7 +107,7 @@ Public Class Form1
             ' SelectedIndexChanged. On an empty list the error is skipped.
             ListBox1.SelectedIndex = 0
         Else
-            For i As Integer = 0 To p - 1
+            For i As Integer = 0 To count - 1
                 If saptawng(i).ToLower.Contains(TextBox1.Text.ToLower) Then
                     ListBox1.Items.Add(saptawng(i).Split(","c)(0))
                 End If
@@ -121,7 +121,7 @@ Public Class Form1
         If RadioButton2.Checked Then
             ListBox1.Items.Clear()
             On Error Resume Next
-            For i As Integer = 0 To p - 1
+            For i As Integer = 0 To count - 1
                 ListBox1.Items.Add(saptawng(i).Split(","c)(0))
             Next
             GroupBox1.Text = "English"
@@ -140,7 +140,7 @@ Public Class Form1
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         If RadioButton1.Checked Then
             ListBox1.Items.Clear()
-            For i As Integer = 0 To p - 1
+            For i As Integer = 0 To count - 1
                 ListBox1.Items.Add(mizotawng(i).Split(","c)(0))
             Next
             GroupBox1.Text = "Mizo Tawng"
